@@ -1,0 +1,9 @@
+Option Strict Off
+Option Explicit On 
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+#Region " Código generado por el Diseñador de Windows Forms "
+
+#End Region
+
+End Class

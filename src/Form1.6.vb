@@ -1,0 +1,579 @@
+Imports System.Data.OleDb
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.Shared
+Imports System.Xml
+Imports System.Xml.Schema
+Imports Microsoft.Web.Services2
+Imports Microsoft.Web.Services2.Security.Tokens
+Imports Microsoft.Web.Services2.Security
+Imports System.Runtime.Remoting.Messaging
+Imports System.Web.Services.Protocols
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub CrearDatasetEnvio()
+        Dim i As Integer
+        Dim sqlWhere As String
+        For i = 0 To ListView1.Items.Count - 1
+            If ListView1.Items.Item(i).Checked Then
+                ' Builds an OR chain over the checked items, with single quotes doubled. With
+                ' nothing checked the WHERE clause is empty and Fill fails into the message box.
+                If sqlWhere = "" Then
+                    sqlWhere = " id_cedula='" & Replace(ListView1.Items.Item(i).Text, "'", "''") & "'"
+                Else
+                    sqlWhere = sqlWhere & " OR  id_cedula='" & Replace(ListView1.Items.Item(i).Text, "'", "''") & "'"
+                End If
+
+            End If
+        Next
+
+        OleDbDataAdapter1.SelectCommand.CommandText = "SELECT Id_Inventario, Id_Articulo, Marca, Modelo, Serie, Fecha_Alta, Tipo_Material, Id_Cedula, " & _
+         "NoFactura, TipoMob, TipoAlta, Id_Clasificacion, Id_Movimiento, YearEjercicio, Cve_Dep, Cve_Area, Estado, " & _
+         "Observaciones, Precio, Cve_Mun, TipMov, Fecha_Mov, PerteneceA, Historial FROM tbl_MobEquipo where " & sqlWhere
+        ' The join lets the same id_cedula condition pick software rows through their equipment
+        ' record.
+        OleDbDataAdapter2.SelectCommand.CommandText = "select tbl_software.* from tbl_software left join tbl_mobequipo on tbl_software.id_inventario=tbl_mobequipo.id_inventario where " & sqlWhere
+        OleDbDataAdapter3.SelectCommand.CommandText = "select tbl_hardware.* from Tbl_Hardware left join tbl_mobequipo on tbl_hardware.id_inventario=tbl_mobequipo.id_inventario where " & sqlWhere
+        OledbDACedulas.SelectCommand.CommandText = "SELECT * FROM Tbl_CedulaAlta WHERE " & sqlWhere
+
+        ' Child tables are cleared before their parents and filled after them, so no child row is
+        ' left without its parent if the typed dataset relates them.
+        DstMobiliario1.Tbl_Software.Clear()
+        DstMobiliario1.Tbl_Hardware.Clear()
+        DstMobiliario1.Tbl_MobEquipo.Clear()
+        DstMobiliario1.Tbl_CedulaAlta.Clear()
+
+        Try
+            OledbDACedulas.Fill(DstMobiliario1.Tbl_CedulaAlta)
+            OleDbDataAdapter1.Fill(DstMobiliario1.Tbl_MobEquipo)
+            OleDbDataAdapter2.Fill(DstMobiliario1.Tbl_Software)
+            OleDbDataAdapter3.Fill(DstMobiliario1.Tbl_Hardware)
+        Catch ex As OleDbException
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, ex.Source)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+
+    End Sub
+
+
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim frmacerca_de As New FormAcercaDe
+        frmacerca_de.ShowDialog()
+    End Sub
+
+    Private Sub mnuRechazadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The status menu items act as a group, so only the selected one stays checked. The action
+        ' button becomes "Eliminar" for rejected records.
+        CargarLvCedulas("X")
+        Me.mnuPorEnviar.Checked = False
+        Me.mnuTodas.Checked = False
+        Me.mnuEnviadas.Checked = False
+        Me.mnuRechazadas.Checked = True
+        Me.mnuProcesadas.Checked = False
+        Button1.Text = "Eliminar"
+    End Sub
+
+    Public Sub EliminarAltas()
+        Dim Datos As CedulaAltas.CedulaAltasWse
+        Dim ds As System.Data.DataSet
+        Dim i As Integer
+        ' Rows come from Fill in the Unchanged state, so Delete only marks them. The count and
+        ' indexes stay valid during the loop.
+        For i = 0 To DstMobiliario1.Tbl_CedulaAlta.Rows.Count - 1
+            DstMobiliario1.Tbl_CedulaAlta.Rows(i).Delete()
+        Next
+        Datos = New CedulaAltas.CedulaAltasWse()
+        ' The service receives the rows marked as deleted.
+        ds = Datos.EliminarCedulaAlta("s", DstMobiliario1)
+        ' Undoes the local deletion. The rows are kept and returned to status "S" rather than
+        ' removed from the local database.
+        DstMobiliario1.RejectChanges()
+        For i = 0 To DstMobiliario1.Tables(0).Rows.Count - 1
+            DstMobiliario1.Tables(0).Rows(i).Item("Status") = "S"
+        Next
+        OledbDACedulas.Update(DstMobiliario1.Tbl_CedulaAlta)
+        CargarCedulas()
+        CargarLvCedulas("X")
+    End Sub
+
+
+
+
+    Private Sub ListView1_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+    Private Sub ListView1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+        TtipEstados.SetToolTip(sender, "")
+
+    End Sub
+
+
+    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Inicializar()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim frm As New FormVisor
+        Dim Tipo As String
+        Tipo = TipoCedula.Tipo
+        ' Any type other than A, B or T opens no report.
+        Select Case Tipo
+            Case "A"
+                CrearSelectionFormula()
+                frm.ReporteName = "FormatoRecibido.rpt"
+                frm.Show()
+            Case "B"
+                CrearSelectionFormula()
+                frm.ReporteName = "FormatoBajaRecibido.rpt"
+                frm.Show()
+            Case "T"
+                CrearSelectionFormula()
+                frm.ReporteName = "FormatoTransferenciaRecibido.rpt"
+                frm.Show()
+        End Select
+    End Sub
+
+    Private Sub CrearSelectionFormula()
+        Dim i As Integer
+        Dim sqlwhere As String
+
+        For i = 0 To ListView1.Items.Count - 1
+
+            If ListView1.Items.Item(i).Checked Then
+                ' Crystal selection formula joined with OR, one term per checked cédula.
+                If sqlwhere = "" Then
+                    sqlwhere = " {Tbl_CedulaAlta.Id_Cedula}='" & ListView1.Items.Item(i).Text & "'"
+                Else
+                    sqlwhere = sqlwhere & " OR  {Tbl_CedulaAlta.Id_Cedula}='" & ListView1.Items.Item(i).Text & "'"
+                End If
+            End If
+        Next
+        ClsCrystal.SelectionFormula = sqlwhere
+
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub CmbYearEjercicio_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+    Private Sub CmbYearEjercicio_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+
+    Private Sub CmbYearEjercicio_SelectionChangeCommitted1(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Val returns 0 for text that does not start with digits.
+        If Me.CmbYearEjercicio.Items.Count > 0 Then
+            Me.Cursor = Cursors.WaitCursor
+            AnioActual = CInt(Val(CmbYearEjercicio.Text))
+            Inicializar()
+            Me.Cursor = Cursors.Default
+
+        End If
+    End Sub
+
+    Private Sub RbCedulaAltas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub RbCedulaBajas_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub RbCedulaBajas_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills the proxy's request context with a signed and encrypted security header. Returns False
+    ''' only when the user cancels the login dialog, and every caller then abandons its web call.
+    ''' </summary>
+    Private Function ConfigureProxy(ByRef proxy As Microsoft.Web.Services2.WebServicesClientProtocol) As Boolean
+        Dim derivedKeyToken As DerivedKeyToken
+        Dim digiSig As MessageSignature
+
+
+        ' login.token is kept between calls, so the dialog appears only on first use or after an
+        ' error handler has set it back to Nothing.
+        If login.token Is Nothing Then
+            If login.ShowDialog() = DialogResult.Cancel Then
+                Return False
+            End If
+        End If
+        proxy.RequestSoapContext.Security.Tokens.Add(login.token)
+
+        ' The signature uses a key derived from the login token, while the body is encrypted with
+        ' the token itself.
+        derivedKeyToken = New DerivedKeyToken(login.token)
+        proxy.RequestSoapContext.Security.Tokens.Add(derivedKeyToken)
+
+        digiSig = New MessageSignature(derivedKeyToken)
+        proxy.RequestSoapContext.Security.Elements.Add(New MessageSignature(derivedKeyToken))
+        ' This derived key Id is what EnviarBajas stores in the Autenticidad column of each
+        ' returned row, tying the local record to this request.
+        Autenticidad = derivedKeyToken.Id
+        proxy.RequestSoapContext.Security.Elements.Add(New EncryptedData(login.token))
+        ' An empty ProxyHost means a direct connection.
+        If ProxyHost <> "" Then
+            Dim proxyobj As New Net.WebProxy(ProxyHost, ProxyPort)
+            proxy.Proxy = proxyobj
+
+        End If
+        Return True
+
+
+    End Function
+
+
+    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        login.ShowDialog()
+
+    End Sub
+
+    Private Sub OleDbDataAdapter5_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs)
+
+    End Sub
+    ''' <summary>
+    ''' Returns Nothing for any type other than A, B or T.
+    ''' </summary>
+    Private Function ObtenDetallesCedula(ByVal TipoCedula As String, ByVal Id_Cedula As String) As DataView
+        Select Case TipoCedula
+            Case "A"
+                Return New DataView(DstDetalleGrid1.Tbl_MobEquipo, "Id_Cedula='" & Id_Cedula & "'", "Id_Cedula", DataViewRowState.CurrentRows)
+            Case "B"
+                Return New DataView(DstDetalleGridBajas1.Tables(0), "id_Cedula = '" & Id_Cedula & "'", "Id_cedula", DataViewRowState.CurrentRows)
+            Case "T"
+                Return New DataView(DstRelacionTransferencia1.Tables(0), "id_Cedula = '" & Id_Cedula & "'", "id_cedula", DataViewRowState.CurrentRows)
+
+        End Select
+    End Function
+    Private Sub OpcionesBajas()
+        Dim chos As ArrayList = GetItemCheck()
+        Dim i As Integer
+
+        Me.Cursor = Cursors.WaitCursor
+
+
+        ' Each checked cédula is loaded and handled on its own. The mode comes from whichever
+        ' status menu item is checked.
+        For i = 0 To chos.Count - 1
+            CrearDatasetEnvioBajas(chos.Item(i))
+            If mnuPorEnviar.Checked Then
+                EnviarBajas()
+            ElseIf Me.mnuRechazadas.Checked Then
+                EliminarBajas()
+
+            ElseIf Me.mnuEnviadas.Checked Then
+                Me.ProcesarBajas(chos.Item(i))
+            Else
+                MsgBox("Proximamente...")
+            End If
+
+        Next i
+        Me.Cursor = Cursors.Default
+        Exit Sub
+
+    End Sub
+    Public Function CrearDatasetEnvioBajas(ByVal sqlwhere1 As String)
+        OledbCedulaBaja.SelectCommand.CommandText = "SELECT * FROM Tbl_CedulaBaja " & _
+            "WHERE id_cedula='" & Replace(sqlwhere1, "'", "''") & "'"
+        ' Loads a single cédula. Tables(0) must be Tbl_CedulaBaja and Tables(1) Tbl_RelacionBaja,
+        ' matching the fills below.
+        OldbDetallegridBaja.SelectCommand.CommandText = "select * from Tbl_RelacionBaja Where id_cedula='" & Replace(sqlwhere1, "'", "''") & "'"
+
+        DstCedulaBajaEnvio1.Tbl_RelacionBaja.Clear()
+        DstCedulaBajaEnvio1.Tbl_CedulaBaja.Clear()
+
+        Try
+            OledbCedulaBaja.Fill(DstCedulaBajaEnvio1.Tables(0))
+            OldbDetallegridBaja.Fill(DstCedulaBajaEnvio1.Tables(1))
+
+        Catch ex As OleDbException
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, ex.Source)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+
+    End Function
+    Public Sub EnviarBajas()
+        Dim Datos As New CedulaBajas.CedulaBajasWse()
+        Dim ds1 As System.Data.DataSet
+        Dim ds As System.Data.DataSet
+        Dim Respuesta As String
+        Dim i As Integer
+        Dim DtParaActualizar As New DataTable
+
+
+        Dim frm As New Form2
+
+        ds1 = DstMobiliario1
+
+
+        ' Writes the dataset to BajaMobi.XML in the working directory, overwriting it on each
+        ' send, and reloads it.
+        DstCedulaBajaEnvio1.WriteXml("BajaMobi.XML")
+
+        DstCedulaBajaEnvio1.Clear()
+        DstCedulaBajaEnvio1.ReadXml("BajaMobi.XML")
+        ' Table names are set again after ReadXml so that Tables(0) and Tables(1) carry the names
+        ' the service call uses.
+        DstCedulaBajaEnvio1.Tables(0).TableName = "Tbl_CedulaBaja"
+        DstCedulaBajaEnvio1.Tables(1).TableName = "Tbl_RelacionBaja"
+        If Not ConfigureProxy(Datos) Then Exit Sub
+
+        Application.DoEvents()
+        Try
+            ds = Datos.BajaCedula(DstCedulaBajaEnvio1)
+            ' If the service returns an empty first table, this throws. The general handler then
+            ' reports it and clears the login token.
+            Respuesta = ds.Tables(0).Rows(0).Item(0)
+            DtParaActualizar = ds.Tables(0)
+
+            For i = 0 To DtParaActualizar.Rows.Count - 1
+                DtParaActualizar.Rows(i).Item("Autenticidad") = Autenticidad
+            Next
+            ' Writes the service's returned rows, now with Autenticidad, back to Tbl_CedulaBaja.
+            OledbCedulaBaja.Update(DtParaActualizar)
+            Application.DoEvents()
+            MessageBox.Show("Operación compleatada", "Envio de bajas", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As OleDbException
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            ' Any failure clears the token so that the next web call asks for a new login.
+            login.token = Nothing
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
+        CargarCedulas()
+        CargarLvCedulas("S")
+        frm.Dispose()
+
+    End Sub
+
+    Private Sub OledbCedulaBaja_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OledbCedulaBaja.RowUpdated
+        Dim i As Integer
+
+        ' Writes every update parameter to the debug output for each row written.
+        For i = 0 To OledbCedulaBaja.UpdateCommand.Parameters.Count - 1
+            Debug.Write(OledbCedulaBaja.UpdateCommand.Parameters.Item(i).ParameterName & "-->" & OledbCedulaBaja.UpdateCommand.Parameters.Item(i).Value & vbLf & vbCr)
+        Next
+    End Sub
+
+
+    Private Sub ChecarEstadoAlta()
+        Dim sqlWhere As String
+        Dim sqlWhere1 As String
+        Dim ds As DataSet
+        Dim Estados As New CedulaAltas.CedulaAltasWse
+        Dim i As Integer
+        For i = 0 To ListView1.Items.Count - 1
+            If ListView1.Items.Item(i).Checked Then
+                If sqlWhere = "" Then
+                    sqlWhere = " id_cedula='" & Replace(ListView1.Items.Item(i).Text, "'", "''") & "'"
+                    sqlWhere1 = " Nocedula='" & ListView1.Items.Item(i).Text & "'"
+                Else
+                    sqlWhere = sqlWhere & " OR  id_cedula='" & Replace(ListView1.Items.Item(i).Text, "'", "''") & "'"
+                    sqlWhere1 = sqlWhere1 & " OR Nocedula='" & ListView1.Items.Item(i).Text & "'"
+                End If
+            End If
+        Next
+        Try
+            ' The wait cursor is set only after login so the dialog shows the normal cursor. A
+            ' cancelled login exits before the lists are reloaded.
+            If Not ConfigureProxy(Estados) Then Exit Sub
+            Me.Cursor = Cursors.WaitCursor
+
+            ' The filter text is evaluated by the service. The returned dataset is written to the
+            ' local database.
+            ds = Estados.EstadoCedula(sqlWhere)
+            OledbDACedulas.Update(ds)
+
+
+        Catch ex As OleDbException
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
+        CargarCedulas()
+        CargarLvCedulas("R")
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub ChecarEstadoBaja(ByVal Id_cedula As String)
+        Dim sqlWhere As String
+        Dim ds2 As New DataSet
+        Dim ds3 As DataSet
+        Dim i As Integer
+        Dim Estados As New CedulaBajas.CedulaBajasWse
+        sqlWhere = " id_cedula='" & Replace(Id_cedula, "'", "''") & "'"
+        Try
+            If Not ConfigureProxy(Estados) Then Exit Sub
+
+            Me.Cursor = Cursors.WaitCursor
+            ds3 = Estados.EstadoCedula(sqlWhere)
+            ' Taken before the Update calls, because Update accepts the changes and GetChanges
+            ' would then return Nothing. This keeps the rows the service changed.
+            ds2 = ds3.GetChanges
+            OledbCedulaBaja.Update(ds3.Tables(0))
+            OldbDetallegridBaja.Update(ds3.Tables(1))
+            If Not (ds2 Is Nothing) Then
+                For i = 0 To ds2.Tables(0).Rows.Count - 1
+                    ' Only cédulas whose returned status is "P" are moved into history.
+                    If ds2.Tables(0).Rows(i).Item("Status") = "P" Then
+                        ProcesarBajas(ds2.Tables(0).Rows(i).Item("Id_Cedula"))
+                    End If
+                Next
+            End If
+
+        Catch ex As OleDbException
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
+        CargarCedulas()
+        CargarLvCedulas("R")
+        Me.Cursor = Cursors.Default
+
+    End Sub
+
+    Public Sub EliminarBajas()
+        Dim Datos As New CedulaBajas.CedulaBajasWse()
+        Dim i As Integer
+        If Not ConfigureProxy(Datos) Then Exit Sub
+
+        ' -1 lets each call wait with no time limit.
+        Datos.Timeout = -1
+        For i = 0 To DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows.Count - 1
+            DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(i).Item("Status") = "S"
+
+            ' One service call per cédula. An exception from any call leaves this method before
+            ' the local Update, so no local status is saved.
+            Datos.EliminarCedula(DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(i).Item("Id_Cedula"))
+        Next i
+        OledbCedulaBaja.Update(DstCedulaBajaEnvio1.Tbl_CedulaBaja)
+        CargarCedulas()
+        CargarLvCedulas("X")
+    End Sub
+    Public Function GetItemCheck() As ArrayList
+        ' Texts are returned in list order, checked items only.
+        Dim al As New ArrayList
+        Dim i As Integer
+        For i = 0 To ListView1.Items.Count - 1
+            If ListView1.Items(i).Checked Then
+                al.Add(ListView1.Items(i).Text)
+            End If
+        Next
+        Return al
+    End Function
+
+    Private Sub OledbTbl_MobEquipoDetalleHistorial_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OleDbDataAdapter2.RowUpdated
+
+    End Sub
+
+    Private Sub AddRow(ByVal myTable As DataTable)
+        Dim myNewRow As DataRow
+        Dim myColumns(myTable.Rows.Count) As Object
+
+        With myTable.Rows
+            myColumns(0) = "hello"
+            myColumns(1) = "world"
+            myColumns(2) = "two"
+            myNewRow = .Add(myColumns)
+        End With
+
+    End Sub
+
+    Private Sub ProcesarBajas(ByVal Id_cedula As String)
+        Dim DsBajasEnviadas As New DataSet
+        Dim j As Integer
+        Dim dt As Data.DataTable
+        Dim i As Integer
+        Dim columnNameHistorial As String
+        Dim k As Integer
+        Dim nuevafilaHistorial As DataRow
+        Dim filahistorial As DataRowCollection
+        ' Reads the date from the first row of DstCedulaBajaEnvio1, so that dataset must already
+        ' hold this cédula, as filled by CrearDatasetEnvioBajas. With no row this line throws.
+        Dim Periodo As Date = DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(0).Item("Fecha_Mov")
+
+        OleDbTbl_MobEquipo.SelectCommand.CommandText = "SELECT Cve_Area, Cve_Dep, Cve_Empleado, Cve_Mun, Estado, Fecha_Alta, Fecha_Mov, Fecha_Resguardo, Historial, Id_Articulo, Id_Cedula, Id_Clasificacion, Id_Inventario, Id_Movimiento, Marca, Modelo, NoFactura, Observaciones, PerteneceA, Precio, Serie, TipMov, Tipo_Material, TipoAlta, TipoMob, YearEjercicio FROM Tbl_MobEquipo where Id_Cedula='" & Replace(Id_cedula, "'", "''") & "'"
+        Dst_Tbl_MobEquipoDetalleHistorial1.a.Clear()
+        OleDbTbl_MobEquipo.Fill(DsBajasEnviadas)
+        OleDbTbl_MobEquipo.Update(DsBajasEnviadas)
+
+        For i = 0 To DsBajasEnviadas.Tables(0).Rows.Count - 1
+            For j = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.a.Rows.Count - 1
+                Trace.Write(Dst_Tbl_MobEquipoDetalleHistorial1.a.Rows(j))
+            Next
+
+            dt = Dst_Tbl_MobEquipoDetalleHistorial1.a
+            ' Declared inside the loop, so each equipment row gets a fresh array and no values
+            ' carry over from the previous row.
+            Dim arraynuevafilahistorial(dt.Columns.Count - 1) As Object
+            filahistorial = dt.Rows
+
+            ' Copies by column name. History columns with no match in Tbl_MobEquipo stay Nothing,
+            ' and Rows.Add gives them the column default.
+            For k = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.a.Columns.Count - 1
+                columnNameHistorial = Dst_Tbl_MobEquipoDetalleHistorial1.a.Columns(k).ColumnName
+                For j = 0 To DsBajasEnviadas.Tables(0).Columns.Count - 1
+
+                    If DsBajasEnviadas.Tables(0).Columns(j).ColumnName = columnNameHistorial Then
+                        arraynuevafilahistorial(k) = DsBajasEnviadas.Tables(0).Rows(i).Item(j)
+                        Exit For
+                    End If
+                Next
+            Next k
+
+            nuevafilaHistorial = filahistorial.Add(arraynuevafilahistorial)
+
+            DsBajasEnviadas.Tables(0).Rows(i).Item("Historial") = "Baja web"
+            ' Counts the disposal as one more movement, so for example 3 becomes 4.
+            DsBajasEnviadas.Tables(0).Rows(i).Item("Id_Movimiento") = DsBajasEnviadas.Tables(0).Rows(i).Item("Id_Movimiento") + 1
+            DsBajasEnviadas.Tables(0).Rows(i).Item("TipMov") = "B"
+            DsBajasEnviadas.Tables(0).Rows(i).Item("Fecha_Mov") = Periodo
+
+        Next i
+        Try
+            ' History rows are written before the equipment rows are changed. If either update
+            ' fails, the error is only shown to the user.
+            OleDbTbl_MobEquipoDetalleHistorial.Update(dt)
+            OleDbTbl_MobEquipo.Update(DsBajasEnviadas)
+            MessageBox.Show("Operación compleatada", "Envio de bajas", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As OleDbException
+            MsgBox(ex.Message)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+
+        End Try
+
+
+    End Sub
+
+End Class
