@@ -413,7 +413,7 @@ Partial Public Class Form1
         '
         Me.mnuEnviadas.Index = 2
         Me.mnuEnviadas.Text = "Cédulas &Enviadas"
-        Me.mnuEnviadas.Visible = False
+        Me.mnuEnviadas.Visible = True
         '
         'mnuProcesadas
         '
@@ -424,7 +424,7 @@ Partial Public Class Form1
         '
         Me.mnuRechazadas.Index = 4
         Me.mnuRechazadas.Text = "Cédulas Rechazadas"
-        Me.mnuRechazadas.Visible = False
+        Me.mnuRechazadas.Visible = True
         '
         'MenuItem5
         '

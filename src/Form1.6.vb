@@ -59,12 +59,12 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         Dim frmacerca_de As New FormAcercaDe
         frmacerca_de.ShowDialog()
     End Sub
 
-    Private Sub mnuRechazadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuRechazadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRechazadas.Click
         ' The status menu items act as a group, so only the selected one stays checked. The action
         ' button becomes "Eliminar" for rejected records.
         CargarLvCedulas("X")
@@ -74,6 +74,111 @@ Partial Public Class Form1
         Me.mnuRechazadas.Checked = True
         Me.mnuProcesadas.Checked = False
         Button1.Text = "Eliminar"
+    End Sub
+
+    Private Sub mnuTodas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTodas.Click
+        CargarLvCedulas("")
+        Me.mnuPorEnviar.Checked = False
+        Me.mnuTodas.Checked = True
+        Me.mnuEnviadas.Checked = False
+        Me.mnuRechazadas.Checked = False
+        Me.mnuProcesadas.Checked = False
+    End Sub
+
+    Private Sub mnuPorEnviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPorEnviar.Click
+        CargarLvCedulas("S")
+        Me.mnuPorEnviar.Checked = True
+        Me.mnuTodas.Checked = False
+        Me.mnuEnviadas.Checked = False
+        Me.mnuRechazadas.Checked = False
+        Me.mnuProcesadas.Checked = False
+        Button1.Text = "Enviar"
+    End Sub
+
+    Private Sub mnuEnviadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnviadas.Click
+        CargarLvCedulas("R")
+        Me.mnuPorEnviar.Checked = False
+        Me.mnuTodas.Checked = False
+        Me.mnuEnviadas.Checked = True
+        Me.mnuRechazadas.Checked = False
+        Me.mnuProcesadas.Checked = False
+        Button1.Text = "Procesar"
+    End Sub
+
+    Private Sub mnuProcesadas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProcesadas.Click
+        CargarLvCedulas("P")
+        Me.mnuPorEnviar.Checked = False
+        Me.mnuTodas.Checked = False
+        Me.mnuEnviadas.Checked = False
+        Me.mnuRechazadas.Checked = False
+        Me.mnuProcesadas.Checked = True
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Select Case TipoCedula.Tipo
+            Case "A"
+                OpcionesAltas()
+            Case "B"
+                OpcionesBajas()
+            Case "T"
+                OpcionesTransferencias()
+        End Select
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim Cedula As String
+        ' ProcesarBajas y ProcesarTransferencias leen el encabezado de la cédula de DstCedulaBajaEnvio1
+        ' y DstEnvioTransferencias1.
+        Select Case TipoCedula.Tipo
+            Case "A"
+                ChecarEstadoAlta()
+            Case "B"
+                For Each Cedula In GetItemCheck()
+                    CrearDatasetEnvioBajas(Cedula)
+                    ChecarEstadoBaja(Cedula)
+                Next
+            Case "T"
+                For Each Cedula In GetItemCheck()
+                    CrearDatasetEnvioTransferencias(Cedula)
+                    ChecarEstadoTransferencia(Cedula)
+                Next
+        End Select
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        If OFDAbrirArchivo.ShowDialog() = DialogResult.OK Then
+            OleDBCNMobiliario.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & OFDAbrirArchivo.FileName
+            SaveSetting(Application.ProductName, "Configuración", "BaseDeDatos", OFDAbrirArchivo.FileName)
+            Inicializar()
+        End If
+    End Sub
+
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As ItemCheckedEventArgs) Handles ListView1.ItemChecked
+        CheckCount = ListView1.CheckedItems.Count
+        Button1.Enabled = CheckCount > 0
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+        If ListView1.SelectedItems.Count > 0 Then
+            DataGrid1.DataSource = ObtenDetallesCedula(TipoCedula.Tipo, ListView1.SelectedItems(0).Text)
+        End If
+    End Sub
+
+    Private Sub ListView1_ItemMouseHover(ByVal sender As Object, ByVal e As ListViewItemMouseHoverEventArgs) Handles ListView1.ItemMouseHover
+        Select Case e.Item.Tag
+            Case "S"
+                TtipEstados.SetToolTip(ListView1, "Por enviar")
+            Case "R"
+                TtipEstados.SetToolTip(ListView1, "Enviada")
+            Case "P"
+                TtipEstados.SetToolTip(ListView1, "Procesada")
+            Case "X"
+                TtipEstados.SetToolTip(ListView1, "Rechazada")
+        End Select
     End Sub
 
     Public Sub EliminarAltas()
@@ -86,6 +191,7 @@ Partial Public Class Form1
             DstMobiliario1.Tbl_CedulaAlta.Rows(i).Delete()
         Next
         Datos = New CedulaAltas.CedulaAltasWse()
+        If Not ConfigureProxy(Datos) Then Exit Sub
         ' The service receives the rows marked as deleted.
         ds = Datos.EliminarCedulaAlta("s", DstMobiliario1)
         ' Undoes the local deletion. The rows are kept and returned to status "S" rather than
@@ -107,17 +213,17 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub ListView1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListView1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.MouseLeave
         TtipEstados.SetToolTip(sender, "")
 
     End Sub
 
 
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Inicializar()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim frm As New FormVisor
         Dim Tipo As String
         Tipo = TipoCedula.Tipo
@@ -171,7 +277,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub CmbYearEjercicio_SelectionChangeCommitted1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CmbYearEjercicio_SelectionChangeCommitted1(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmbYearEjercicio.SelectionChangeCommitted
         ' Val returns 0 for text that does not start with digits.
         If Me.CmbYearEjercicio.Items.Count > 0 Then
             Me.Cursor = Cursors.WaitCursor
@@ -235,12 +341,12 @@ Partial Public Class Form1
     End Function
 
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
         login.ShowDialog()
 
     End Sub
 
-    Private Sub OleDbDataAdapter5_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs)
+    Private Sub OleDbDataAdapter5_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OledbDACedulas.RowUpdated
 
     End Sub
     ''' <summary>
@@ -523,16 +629,16 @@ Partial Public Class Form1
         Dim Periodo As Date = DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(0).Item("Fecha_Mov")
 
         OleDbTbl_MobEquipo.SelectCommand.CommandText = "SELECT Cve_Area, Cve_Dep, Cve_Empleado, Cve_Mun, Estado, Fecha_Alta, Fecha_Mov, Fecha_Resguardo, Historial, Id_Articulo, Id_Cedula, Id_Clasificacion, Id_Inventario, Id_Movimiento, Marca, Modelo, NoFactura, Observaciones, PerteneceA, Precio, Serie, TipMov, Tipo_Material, TipoAlta, TipoMob, YearEjercicio FROM Tbl_MobEquipo where Id_Cedula='" & Replace(Id_cedula, "'", "''") & "'"
-        Dst_Tbl_MobEquipoDetalleHistorial1.a.Clear()
+        Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Clear()
         OleDbTbl_MobEquipo.Fill(DsBajasEnviadas)
         OleDbTbl_MobEquipo.Update(DsBajasEnviadas)
 
         For i = 0 To DsBajasEnviadas.Tables(0).Rows.Count - 1
-            For j = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.a.Rows.Count - 1
-                Trace.Write(Dst_Tbl_MobEquipoDetalleHistorial1.a.Rows(j))
+            For j = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Rows.Count - 1
+                Trace.Write(Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Rows(j))
             Next
 
-            dt = Dst_Tbl_MobEquipoDetalleHistorial1.a
+            dt = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
             ' Declared inside the loop, so each equipment row gets a fresh array and no values
             ' carry over from the previous row.
             Dim arraynuevafilahistorial(dt.Columns.Count - 1) As Object
@@ -540,8 +646,8 @@ Partial Public Class Form1
 
             ' Copies by column name. History columns with no match in Tbl_MobEquipo stay Nothing,
             ' and Rows.Add gives them the column default.
-            For k = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.a.Columns.Count - 1
-                columnNameHistorial = Dst_Tbl_MobEquipoDetalleHistorial1.a.Columns(k).ColumnName
+            For k = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Columns.Count - 1
+                columnNameHistorial = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Columns(k).ColumnName
                 For j = 0 To DsBajasEnviadas.Tables(0).Columns.Count - 1
 
                     If DsBajasEnviadas.Tables(0).Columns(j).ColumnName = columnNameHistorial Then
@@ -574,6 +680,158 @@ Partial Public Class Form1
         End Try
 
 
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        GetConfProxy()
+        ' La base de datos que se abrió la última vez; mientras no hay, Mobiliario.mdb en la
+        ' carpeta del programa.
+        OleDBCNMobiliario.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
+            GetSetting(Application.ProductName, "Configuración", "BaseDeDatos", System.IO.Path.Combine(Application.StartupPath, "Mobiliario.mdb"))
+        Try
+            OleDbDAYearEjercicio.Fill(DstYearEjercicio1)
+            ' Mono no sigue en DisplayMember la ruta "Tabla.Columna" sobre un DataSet, ni elige el
+            ' primer ejercicio cuando la lista se llena: se enlaza la tabla ya llena.
+            CmbYearEjercicio.DataSource = DstYearEjercicio1.Tables("Cat_YearEjercicio")
+            CmbYearEjercicio.DisplayMember = "YearEjercicio"
+            AnioActual = CInt(Val(CmbYearEjercicio.Text))
+            Inicializar()
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Inicializar()
+        If RbCedulaBajas.Checked Then
+            TipoCedula.Tipo = "B"
+            TipoCedula.Tabla = "Tbl_CedulaBaja"
+            TipoCedula.TablaDetalles = "Tbl_RelacionBaja"
+            TipoCedula.TablaDetallesSelectCommand = "SELECT Id_Cedula, Id_Inventario, Observaciones FROM Tbl_RelacionBaja"
+        ElseIf RbCedulaTransferencia.Checked Then
+            TipoCedula.Tipo = "T"
+            TipoCedula.Tabla = "Tbl_CedulaTransferencia"
+            TipoCedula.TablaDetalles = "Tbl_RelacionTransferencia"
+            TipoCedula.TablaDetallesSelectCommand = "SELECT Id_Cedula, Id_Inventario, Observaciones FROM Tbl_RelacionTransferencia"
+        Else
+            TipoCedula.Tipo = "A"
+            TipoCedula.Tabla = "Tbl_CedulaAlta"
+            TipoCedula.TablaDetalles = "Tbl_MobEquipo"
+            TipoCedula.TablaDetallesSelectCommand = OleDbSelectCommand5.CommandText
+        End If
+        CargarCedulas()
+        If mnuPorEnviar.Checked Then
+            CargarLvCedulas("S")
+        ElseIf mnuEnviadas.Checked Then
+            CargarLvCedulas("R")
+        ElseIf mnuProcesadas.Checked Then
+            CargarLvCedulas("P")
+        ElseIf mnuRechazadas.Checked Then
+            CargarLvCedulas("X")
+        Else
+            CargarLvCedulas("")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Carga en DstCedulas1 las cédulas del tipo y el ejercicio elegidos, y los detalles que lee
+    ''' ObtenDetallesCedula.
+    ''' </summary>
+    Private Sub CargarCedulas()
+        Dim Encabezados As New OleDbDataAdapter
+        Dim Detalles As OleDbDataAdapter
+        Dim TablaDetalles As DataTable
+        Encabezados.SelectCommand = New OleDbCommand
+        Encabezados.SelectCommand.Connection = OleDBCNMobiliario
+        Encabezados.SelectCommand.CommandText = "SELECT * FROM " & TipoCedula.Tabla & " WHERE YearGenerado = ?"
+        Encabezados.SelectCommand.Parameters.Add(New OleDbParameter("YearGenerado", OleDbType.SmallInt, 0, "YearGenerado")).Value = AnioActual
+        Select Case TipoCedula.Tipo
+            Case "A"
+                Detalles = OleDbDataAdapter4
+                TablaDetalles = DstDetalleGrid1.Tbl_MobEquipo
+            Case "B"
+                Detalles = OldbDetallegridBaja
+                TablaDetalles = DstDetalleGridBajas1.Tables(0)
+            Case Else
+                Detalles = AdapRelTransferencia
+                TablaDetalles = DstRelacionTransferencia1.Tables(0)
+        End Select
+        ' CrearDatasetEnvioBajas deja en OldbDetallegridBaja la consulta de una sola cédula.
+        Detalles.SelectCommand.CommandText = TipoCedula.TablaDetallesSelectCommand
+        DstCedulas1.Clear()
+        TablaDetalles.Clear()
+        Encabezados.Fill(DstCedulas1, TipoCedula.Tabla)
+        Detalles.Fill(TablaDetalles)
+    End Sub
+
+    ''' <summary>
+    ''' Lista las cédulas cargadas con el Status dado; con "" las lista todas.
+    ''' </summary>
+    Private Sub CargarLvCedulas(ByVal Status As String)
+        Dim Fila As DataRow
+        Dim Elemento As ListViewItem
+        ListView1.Items.Clear()
+        CheckCount = 0
+        Button1.Enabled = False
+        For Each Fila In DstCedulas1.Tables(TipoCedula.Tabla).Rows
+            If Status = "" Or Fila("Status") & "" = Status Then
+                Elemento = ListView1.Items.Add(Fila("Id_Cedula") & "")
+                Elemento.Tag = Fila("Status") & ""
+                Elemento.SubItems.Add(Fila("Fecha_Mov") & "")
+                Elemento.SubItems.Add(Fila("Observaciones") & "")
+                Elemento.SubItems.Add(Fila("Fecha_Proceso") & "")
+            End If
+        Next
+    End Sub
+
+    Public Sub EnviarAltas()
+        Dim Datos As New CedulaAltas.CedulaAltasWse()
+        Dim ds As System.Data.DataSet
+        Dim i As Integer
+        If Not ConfigureProxy(Datos) Then Exit Sub
+
+        Application.DoEvents()
+        Try
+            ds = Datos.AltasMobiliario("s", DstMobiliario1)
+            For i = 0 To ds.Tables(0).Rows.Count - 1
+                ds.Tables(0).Rows(i).Item("Autenticidad") = Autenticidad
+            Next
+            OledbDACedulas.Update(ds.Tables(0))
+            Application.DoEvents()
+            MessageBox.Show("Operación completada", "Envio de altas", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Catch ex As OleDbException
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
+        CargarCedulas()
+        CargarLvCedulas("S")
+    End Sub
+
+    Private Sub ProcesarAltas()
+        Dim Datos As New CedulaAltas.CedulaAltasWse()
+        Dim ds As System.Data.DataSet
+        If Not ConfigureProxy(Datos) Then Exit Sub
+
+        Try
+            ds = Datos.ProcesoAltaCedula("s", DstMobiliario1)
+            OledbDACedulas.Update(ds.Tables("Tbl_CedulaAlta"))
+        Catch ex As OleDbException
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
+        CargarCedulas()
+        CargarLvCedulas("R")
     End Sub
 
 End Class

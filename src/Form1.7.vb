@@ -67,15 +67,15 @@ Partial Public Class Form1
     Private Sub RbCedulaAltas_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub RbCedulaBajas_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RbCedulaBajas_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RbCedulaBajas.Click
         Inicializar()
     End Sub
 
-    Private Sub RbCedulaTransferencia_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RbCedulaTransferencia_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RbCedulaTransferencia.Click
         Inicializar()
     End Sub
 
-    Private Sub RbCedulaAltas_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RbCedulaAltas_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RbCedulaAltas.Click
         Inicializar()
     End Sub
 

@@ -138,6 +138,10 @@ Partial Public Class Form1
     ''' not kept by this class alone.
     ''' </summary>
     Public CheckCount As Integer
+    ' El tipo de cédula que se muestra (altas, bajas o transferencias) y sus tablas.
+    Private TipoCedula As New ClsCedulas
+    ' El ejercicio fiscal elegido en CmbYearEjercicio.
+    Private AnioActual As Integer
 
 #Region " Windows Form Designer generated code "
 
