@@ -53,7 +53,7 @@ Partial Public Class Form1
         'OleDbSelectCommand14
         '
         Me.OleDbSelectCommand14.CommandText = "SELECT Cve_Area, Cve_Dep, Cve_Empleado, Cve_Mun, Estado, Fecha_Alta, Fecha_Mov, " & _
-            "Fecha_Resguardo, Historial, Id_Articulo, Id_Cedula, Id_Clasificacion, Id_Invento" & _
+            "Fecha_Resguardo, Historial, Id_Articulo, Id_Cedula, Id_Clasificacion, Id_Inventa" & _
             "rio, Id_Movimiento, Marca, Modelo, NoFactura, Observaciones, PerteneceA, Precio," & _
             " Serie, TipMov, Tipo_Material, TipoAlta, TipoMob, YearEjercicio FROM Tmp_MobEqui" & _
             "po"

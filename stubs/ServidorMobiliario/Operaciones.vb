@@ -211,6 +211,8 @@ Module Operaciones
         Completar(Equipos, ColumnasTmpMobEquipo)
         Completar(Programas, ColumnasTmpSoftware)
         Completar(Componentes, ColumnasTmpHardware)
+        ' Tbl_Hardware no lleva Completo, un campo Sí/No de Tmp_Hardware: va en No.
+        Componentes.Columns("Completo").DefaultValue = False
 
         Dim Transferencia As DataRow
         Dim Relacion As DataRow

@@ -11,7 +11,8 @@ Public Module Ayudante
     ' El Application.ProductName del programa, bajo el que guarda sus opciones.
     Public ReadOnly Programa As String = CType(Attribute.GetCustomAttribute(GetType(Form1).Assembly, GetType(System.Reflection.AssemblyProductAttribute)), System.Reflection.AssemblyProductAttribute).Product
 
-    ' Cédulas de 2026 (y una de 2027) de los tres tipos, con sus artículos.
+    ' Cédulas de 2026 (y una de 2027) de los tres tipos, con sus artículos; el Id_Cedula de un
+    ' artículo es el de su último movimiento.
     Public ReadOnly DatosBase() As String = {
         "INSERT INTO Cat_Dependencia VALUES ('D01')",
         "INSERT INTO Cat_YearEjercicio VALUES (2026), (2027)",
@@ -25,20 +26,22 @@ Public Module Ayudante
         " ('INV-A1','AREA1','D01',7,1,'B','2026-01-10 00:00:00','2026-01-10 00:00:00','Alta','1','ALT-1',1,1,'Dell','OptiPlex','S1',15000.5,'A','EC','C','E',2026)," &
         " ('INV-A2','AREA1','D01',7,1,'B','2026-01-11 00:00:00','2026-01-11 00:00:00','Alta','2','ALT-2',1,1,'HP','LaserJet','S2',4000,'A','EC','C','E',2026)," &
         " ('INV-A3','AREA1','D01',7,1,'B','2026-01-12 00:00:00','2026-01-12 00:00:00','Alta','3','ALT-3',2,1,'Steelcase','Silla','S3',1200,'A','MO','C','M',2026)," &
-        " ('INV-B1','AREA2','D01',8,1,'R','2025-03-01 00:00:00','2025-03-01 00:00:00','Alta','4','ALT-4',2,3,'Acme','Mesa',NULL,800,'A','MO','C','M',2025)," &
-        " ('INV-B2','AREA2','D01',8,1,'M','2025-03-01 00:00:00','2025-03-01 00:00:00','Alta','5','ALT-4',2,1,'Acme','Archivero',NULL,900,'A','MO','C','M',2025)," &
-        " ('INV-T1','AREA3','D01',9,1,'B','2025-04-01 00:00:00','2025-04-01 00:00:00','Alta','6','ALT-4',1,2,'Lenovo','ThinkPad','S9',20000,'A','EC','C','E',2025)",
+        " ('INV-B1','AREA2','D01',8,1,'R','2025-03-01 00:00:00','2025-03-01 00:00:00','Alta','4','BAJ-1',2,3,'Acme','Mesa',NULL,800,'A','MO','C','M',2025)," &
+        " ('INV-B2','AREA2','D01',8,1,'M','2025-03-01 00:00:00','2025-03-01 00:00:00','Alta','5','BAJ-1',2,1,'Acme','Archivero',NULL,900,'A','MO','C','M',2025)," &
+        " ('INV-B3','AREA2','D01',8,1,'M','2025-03-01 00:00:00','2025-03-01 00:00:00','Alta','7','BAJ-3',2,2,'Acme','Librero',NULL,700,'A','MO','C','M',2025)," &
+        " ('INV-T1','AREA3','D01',9,1,'B','2025-04-01 00:00:00','2025-04-01 00:00:00','Alta','6','TRA-1',1,2,'Lenovo','ThinkPad','S9',20000,'A','EC','C','E',2025)," &
+        " ('INV-T2','AREA3','D01',9,1,'B','2025-04-01 00:00:00','2025-04-01 00:00:00','Alta','8','TRA-2',1,1,'Lenovo','IdeaPad','S8',18000,'A','EC','C','E',2025)",
         "INSERT INTO Tbl_Software VALUES ('INV-A1','DVD',1,0,1,10,5,1,1,'Ofimática','Oficina',1,'Windows',0,'U','2024')",
         "INSERT INTO Tbl_Hardware VALUES ('INV-A1','500 GB','16 GB',1,'i7','3 GHz')",
         "INSERT INTO Tbl_CedulaBaja VALUES ('BAJ-1','D01',2026,1,'2026-03-01 00:00:00','S','baja uno',NULL,NULL)," &
         " ('BAJ-2','D01',2026,2,'2026-03-02 00:00:00','S','baja dos',NULL,NULL)," &
         " ('BAJ-3','D01',2026,3,'2026-03-03 00:00:00','R','baja tres',NULL,'SecurityToken-4')," &
         " ('BAJ-4','D01',2026,4,'2026-03-04 00:00:00','X','baja cuatro','2026-03-20 00:00:00','SecurityToken-5')",
-        "INSERT INTO Tbl_RelacionBaja VALUES ('BAJ-1','INV-B1','rota'), ('BAJ-1','INV-B2','obsoleto'), ('BAJ-2','INV-A3','rota')",
+        "INSERT INTO Tbl_RelacionBaja VALUES ('BAJ-1','INV-B1','rota'), ('BAJ-1','INV-B2','obsoleto'), ('BAJ-2','INV-A3','rota'), ('BAJ-3','INV-B3','apolillado')",
         "INSERT INTO Tbl_CedulaTransferencia VALUES ('TRA-1','D01','D02',2026,1,'2026-04-01 00:00:00','S','transferencia uno',NULL,NULL)," &
         " ('TRA-2','D01','D02',2026,2,'2026-04-02 00:00:00','R','transferencia dos',NULL,'SecurityToken-6')," &
         " ('TRA-3','D01','D02',2026,3,'2026-04-03 00:00:00','X','transferencia tres','2026-04-20 00:00:00','SecurityToken-7')",
-        "INSERT INTO Tbl_RelacionTransferencia VALUES ('TRA-1','INV-T1','a la D02'), ('TRA-2','INV-A2','a la D02')"}
+        "INSERT INTO Tbl_RelacionTransferencia VALUES ('TRA-1','INV-T1','a la D02'), ('TRA-2','INV-T2','a la D02')"}
 
     ''' <summary>
     ''' Corre la acción en el hilo de la interfaz, el mismo para todas las pruebas, y devuelve su
@@ -166,6 +169,64 @@ Public Module Ayudante
         Control.GetType().GetMethod(Metodo, System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(Control, New Object() {Argumentos})
     End Sub
 End Module
+
+''' <summary>
+''' El servidor sustituto de los servicios (stubs/ServidorMobiliario) en un puerto libre, con su
+''' propio archivo, mientras existe.
+''' </summary>
+Public Class Servidor
+    Implements IDisposable
+
+    Public ReadOnly Puerto As Integer = PuertoLibre()
+    Public ReadOnly Almacen As String = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "Servidor-" & Guid.NewGuid().ToString("N") & ".xml")
+    Private ReadOnly Proceso As Process
+
+    Public Sub New()
+        Dim Listo As New System.Threading.ManualResetEvent(False)
+        Dim Inicio As New ProcessStartInfo("mono", """" & System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ServidorMobiliario.exe") & """ " & Puerto & " """ & Almacen & """")
+        Inicio.UseShellExecute = False
+        Inicio.RedirectStandardOutput = True
+        Proceso = New Process
+        Proceso.StartInfo = Inicio
+        AddHandler Proceso.OutputDataReceived, Sub(sender, e)
+                                                   If e.Data IsNot Nothing AndAlso e.Data.StartsWith("Escuchando") Then Listo.Set()
+                                               End Sub
+        Proceso.Start()
+        Proceso.BeginOutputReadLine()
+        Assert.True(Listo.WaitOne(30000), "El servidor no arrancó")
+        UsarProxy("127.0.0.1", Puerto)
+    End Sub
+
+    ''' <summary>
+    ''' Lo que hace la oficina central: procesar (P) o rechazar (X) una cédula.
+    ''' </summary>
+    Public Sub Decidir(ByVal Cedula As String, ByVal Status As String, ByVal Observaciones As String)
+        Using Cliente As New System.Net.WebClient
+            Cliente.Proxy = Nothing
+            Cliente.DownloadString("http://127.0.0.1:" & Puerto & "/admin?cedula=" & Cedula & "&status=" & Status & "&observaciones=" & Uri.EscapeDataString(Observaciones))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Las claves de las cédulas que guarda el servidor en la tabla dada.
+    ''' </summary>
+    Public Function Cedulas(ByVal Tabla As String) As List(Of String)
+        Dim Guardado As New DataSet
+        Dim Lista As New List(Of String)
+        If System.IO.File.Exists(Almacen) Then Guardado.ReadXml(Almacen)
+        If Guardado.Tables.Contains(Tabla) Then
+            For Each Fila As DataRow In Guardado.Tables(Tabla).Rows
+                Lista.Add(Fila("Id_Cedula"))
+            Next
+        End If
+        Return Lista
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Proceso.Kill()
+        Proceso.WaitForExit()
+    End Sub
+End Class
 
 ''' <summary>
 ''' Mientras existe, cada diálogo modal que se abre queda en Vistos, se le da a Responder (que
