@@ -120,7 +120,7 @@ Namespace Global.System.Data.OleDb
                         Return Convert.ToDouble(s, inv) <> 0
                     End If
                     Return Convert.ToBoolean(value, inv)
-                Case OleDbType.Date, OleDbType.DBDate, OleDbType.DBTimeStamp
+                Case OleDbType.DBDate, OleDbType.DBTimeStamp
                     Dim d As DateTime
                     Dim s As String = TryCast(value, String)
                     If s Is Nothing Then
@@ -138,11 +138,8 @@ Namespace Global.System.Data.OleDb
                     Return DateTime.SpecifyKind(d, DateTimeKind.Unspecified)
                 Case OleDbType.SmallInt : Return Convert.ToInt16(value, inv)
                 Case OleDbType.Integer : Return Convert.ToInt32(value, inv)
-                Case OleDbType.BigInt : Return Convert.ToInt64(value, inv)
                 Case OleDbType.UnsignedTinyInt : Return Convert.ToByte(value, inv)
                 Case OleDbType.Currency : Return Convert.ToDecimal(value, inv)
-                Case OleDbType.Double : Return Convert.ToDouble(value, inv)
-                Case OleDbType.Single : Return Convert.ToSingle(value, inv)
                 Case Else
                     Return value
             End Select

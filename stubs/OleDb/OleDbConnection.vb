@@ -14,10 +14,6 @@ Namespace Global.System.Data.OleDb
         Public Sub New()
         End Sub
 
-        Public Sub New(connectionString As String)
-            Me.ConnectionString = connectionString
-        End Sub
-
         Public Overrides Property ConnectionString As String
             Get
                 Return _connectionString

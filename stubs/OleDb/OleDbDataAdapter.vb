@@ -3,14 +3,12 @@
 
 Namespace Global.System.Data.OleDb
 
-    Public Delegate Sub OleDbRowUpdatingEventHandler(sender As Object, e As OleDbRowUpdatingEventArgs)
     Public Delegate Sub OleDbRowUpdatedEventHandler(sender As Object, e As OleDbRowUpdatedEventArgs)
 
     ' Fill and Update are DbDataAdapter's own; the four typed command properties are the base's.
     Public NotInheritable Class OleDbDataAdapter
         Inherits DbDataAdapter
 
-        Public Event RowUpdating As OleDbRowUpdatingEventHandler
         Public Event RowUpdated As OleDbRowUpdatedEventHandler
 
         Public Sub New()
@@ -52,39 +50,13 @@ Namespace Global.System.Data.OleDb
             End Set
         End Property
 
-        Protected Overrides Function CreateRowUpdatingEvent(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping) As RowUpdatingEventArgs
-            Return New OleDbRowUpdatingEventArgs(dataRow, command, statementType, tableMapping)
-        End Function
-
         Protected Overrides Function CreateRowUpdatedEvent(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping) As RowUpdatedEventArgs
             Return New OleDbRowUpdatedEventArgs(dataRow, command, statementType, tableMapping)
         End Function
 
-        Protected Overrides Sub OnRowUpdating(value As RowUpdatingEventArgs)
-            RaiseEvent RowUpdating(Me, DirectCast(value, OleDbRowUpdatingEventArgs))
-        End Sub
-
         Protected Overrides Sub OnRowUpdated(value As RowUpdatedEventArgs)
             RaiseEvent RowUpdated(Me, DirectCast(value, OleDbRowUpdatedEventArgs))
         End Sub
-
-    End Class
-
-    Public NotInheritable Class OleDbRowUpdatingEventArgs
-        Inherits RowUpdatingEventArgs
-
-        Public Sub New(dataRow As DataRow, command As IDbCommand, statementType As StatementType, tableMapping As DataTableMapping)
-            MyBase.New(dataRow, command, statementType, tableMapping)
-        End Sub
-
-        Public Shadows Property Command As OleDbCommand
-            Get
-                Return DirectCast(MyBase.Command, OleDbCommand)
-            End Get
-            Set(value As OleDbCommand)
-                MyBase.Command = value
-            End Set
-        End Property
 
     End Class
 

@@ -54,15 +54,12 @@ Namespace Global.System.Data.OleDb
                 Select Case _oleDbType
                     Case OleDbType.Boolean : Return DbType.Boolean
                     Case OleDbType.Currency : Return DbType.Currency
-                    Case OleDbType.Date, OleDbType.DBTimeStamp : Return DbType.DateTime
+                    Case OleDbType.DBTimeStamp : Return DbType.DateTime
                     Case OleDbType.DBDate : Return DbType.Date
                     Case OleDbType.SmallInt : Return DbType.Int16
                     Case OleDbType.Integer : Return DbType.Int32
-                    Case OleDbType.BigInt : Return DbType.Int64
                     Case OleDbType.UnsignedTinyInt : Return DbType.Byte
-                    Case OleDbType.Double : Return DbType.Double
-                    Case OleDbType.Single : Return DbType.Single
-                    Case OleDbType.Char, OleDbType.VarChar : Return DbType.AnsiString
+                    Case OleDbType.VarChar : Return DbType.AnsiString
                     Case Else : Return DbType.String
                 End Select
             End Get
@@ -74,10 +71,7 @@ Namespace Global.System.Data.OleDb
                     Case DbType.DateTime : _oleDbType = OleDbType.DBTimeStamp
                     Case DbType.Int16 : _oleDbType = OleDbType.SmallInt
                     Case DbType.Int32 : _oleDbType = OleDbType.Integer
-                    Case DbType.Int64 : _oleDbType = OleDbType.BigInt
                     Case DbType.Byte : _oleDbType = OleDbType.UnsignedTinyInt
-                    Case DbType.Double : _oleDbType = OleDbType.Double
-                    Case DbType.Single : _oleDbType = OleDbType.Single
                     Case DbType.AnsiString : _oleDbType = OleDbType.VarChar
                     Case Else : _oleDbType = OleDbType.VarWChar
                 End Select

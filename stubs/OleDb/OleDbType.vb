@@ -6,20 +6,13 @@ Namespace Global.System.Data.OleDb
     Public Enum OleDbType
         SmallInt = 2
         [Integer] = 3
-        [Single] = 4
-        [Double] = 5
         Currency = 6
-        [Date] = 7
         [Boolean] = 11
         UnsignedTinyInt = 17
-        BigInt = 20
-        [Char] = 129
-        WChar = 130
         DBDate = 133
         DBTimeStamp = 135
         VarChar = 200
         VarWChar = 202
-        LongVarWChar = 203
     End Enum
 
 End Namespace
