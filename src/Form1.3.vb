@@ -545,7 +545,6 @@ Partial Public Class Form1
         Me.CmbYearEjercicio.DataSource = Me.DstYearEjercicio1
         Me.CmbYearEjercicio.DisplayMember = "Cat_YearEjercicio.YearEjercicio"
         Me.CmbYearEjercicio.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.CmbYearEjercicio.ItemHeight = 13
         Me.CmbYearEjercicio.Location = New System.Drawing.Point(460, 19)
         Me.CmbYearEjercicio.Name = "CmbYearEjercicio"
         Me.CmbYearEjercicio.Size = New System.Drawing.Size(121, 21)

@@ -149,7 +149,7 @@ Partial Public Class Form1
         If OFDAbrirArchivo.ShowDialog() = DialogResult.OK Then
             OleDBCNMobiliario.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & OFDAbrirArchivo.FileName
             SaveSetting(Application.ProductName, "Configuración", "BaseDeDatos", OFDAbrirArchivo.FileName)
-            Inicializar()
+            CargarEjercicios()
         End If
     End Sub
 
@@ -688,12 +688,21 @@ Partial Public Class Form1
         ' carpeta del programa.
         OleDBCNMobiliario.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
             GetSetting(Application.ProductName, "Configuración", "BaseDeDatos", System.IO.Path.Combine(Application.StartupPath, "Mobiliario.mdb"))
+        CargarEjercicios()
+    End Sub
+
+    ''' <summary>
+    ''' Lee en CmbYearEjercicio los ejercicios de la base abierta, toma el primero y lista sus cédulas.
+    ''' </summary>
+    Private Sub CargarEjercicios()
         Try
+            DstYearEjercicio1.Tables("Cat_YearEjercicio").Clear()
             OleDbDAYearEjercicio.Fill(DstYearEjercicio1)
             ' Mono no sigue en DisplayMember la ruta "Tabla.Columna" sobre un DataSet, ni elige el
-            ' primer ejercicio cuando la lista se llena: se enlaza la tabla ya llena.
+            ' primer ejercicio cuando la lista se llena: se enlaza la tabla y se elige el primero.
             CmbYearEjercicio.DataSource = DstYearEjercicio1.Tables("Cat_YearEjercicio")
             CmbYearEjercicio.DisplayMember = "YearEjercicio"
+            If CmbYearEjercicio.Items.Count > 0 Then CmbYearEjercicio.SelectedIndex = 0
             AnioActual = CInt(Val(CmbYearEjercicio.Text))
             Inicializar()
         Catch ex As Exception

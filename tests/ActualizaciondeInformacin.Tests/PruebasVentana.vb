@@ -6,10 +6,11 @@ Option Explicit On
 Public Class PruebasVentana
 
     <Fact>
-    Public Sub AbrirOtraBaseListaSusCedulasYLaRecuerda()
+    Public Sub AbrirOtraBaseListaSusEjerciciosYCedulasYLaRecuerda()
         Dim Base As String = CrearBase(DatosBase)
-        Dim Otra As String = CrearBase("INSERT INTO Cat_YearEjercicio VALUES (2026)",
-                                       "INSERT INTO Tbl_CedulaAlta VALUES ('OTRA-1','D05',2026,1,'2026-05-01 00:00:00','S',NULL,NULL,NULL)")
+        Dim Otra As String = CrearBase("INSERT INTO Cat_YearEjercicio VALUES (2025), (2026)",
+                                       "INSERT INTO Tbl_CedulaAlta VALUES ('OTRA-1','D05',2025,1,'2025-05-01 00:00:00','S',NULL,NULL,NULL)," &
+                                       " ('OTRA-2','D05',2026,1,'2026-05-01 00:00:00','S',NULL,NULL,NULL)")
         EnUI(Sub()
                  Using Ventana As Form1 = AbrirVentana(Base),
                        Abrir As New Dialogos(Sub(Dialogo)
@@ -20,7 +21,10 @@ Public Class PruebasVentana
                                                      If Control.Text = "Open" Then CType(Control, Button).PerformClick()
                                                  Next
                                              End Sub)
+                     Ventana.CmbYearEjercicio.SelectedIndex = 1
                      Ventana.MenuItem3.PerformClick()
+                     Assert.Equal({"2025", "2026"}, Ventana.CmbYearEjercicio.Items.Cast(Of Object)().Select(Function(Anio) Ventana.CmbYearEjercicio.GetItemText(Anio)))
+                     Assert.Equal("2025", Ventana.CmbYearEjercicio.Text)
                      Assert.Equal({"OTRA-1"}, Claves(Ventana))
                  End Using
                  Assert.Equal(Otra, GetSetting(Programa, "Configuración", "BaseDeDatos", ""))
