@@ -609,9 +609,8 @@ Partial Public Class Form1
         'OleDbInsertCommand6
         '
         Me.OleDbInsertCommand6.CommandText = "INSERT INTO Tbl_CedulaBaja(Id_Cedula, Cve_Dep, YearGenerado, NoCedula, Fecha_Mov," & _
-        " Status, Observaciones, Fecha_Proceso) VALUES (?, ?, ?, ?, ?, ?, ?, ?); SELECT Id" & _
-        "_Cedula, Cve_Dep, YearGenerado, NoCedula, Fecha_Mov, Status, Observaciones, Fech" & _
-        "a_Proceso FROM Tbl_CedulaBaja WHERE (Id_Cedula = ?)"
+        " Status, Observaciones, Fecha_Proceso) VALUES (?, ?, ?, ?, ?, ?, ?, ?)"
+        Me.OleDbInsertCommand6.Connection = Me.OleDBCNMobiliario
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Id_Cedula", System.Data.OleDb.OleDbType.VarWChar, 15, "Id_Cedula"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Cve_Dep", System.Data.OleDb.OleDbType.VarChar, 5, "Cve_Dep"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("YearGenerado", System.Data.OleDb.OleDbType.SmallInt, 2, "YearGenerado"))
@@ -620,7 +619,6 @@ Partial Public Class Form1
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Status", System.Data.OleDb.OleDbType.VarWChar, 1, "Status"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Observaciones", System.Data.OleDb.OleDbType.VarChar, 2147483647, "Observaciones"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Fecha_Proceso", System.Data.OleDb.OleDbType.DBTimeStamp, 4, "Fecha_Proceso"))
-        Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Select_Id_Cedula", System.Data.OleDb.OleDbType.VarWChar, 15, "Id_Cedula"))
         '
         'OleDbSelectCommand8
         '

@@ -19,18 +19,20 @@ Partial Public Class Form1
         '
         'OleDbInsertCommand9
         '
-        Me.OleDbInsertCommand9.CommandText = "INSERT INTO Tmp_MobEquipo (Cve_Area, Cve_Dep, Cve_Mun, Estado, Fecha_Alta, Fecha_" & _
-            "Mov, Historial, Id_Articulo, Id_Cedula, Id_Clasificacion, Id_Inventario, Id_Movi" & _
+        Me.OleDbInsertCommand9.CommandText = "INSERT INTO Tmp_MobEquipo (Cve_Area, Cve_Dep, Cve_Empleado, Cve_Mun, Estado, Fecha_Alta, Fecha_" & _
+            "Mov, Fecha_Resguardo, Historial, Id_Articulo, Id_Cedula, Id_Clasificacion, Id_Inventario, Id_Movi" & _
             "miento, Marca, Modelo, NoFactura, Observaciones, PerteneceA, Precio, Serie, TipM" & _
-            "ov, Tipo_Material, TipoAlta, TipoMob, YearEjercicio) VALUES (?, ?, ?, ?, ?, ?, ?," & _
+            "ov, Tipo_Material, TipoAlta, TipoMob, YearEjercicio) VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?," & _
             " ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)"
         Me.OleDbInsertCommand9.Connection = Me.OleDBCNMobiliario
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Cve_Area", System.Data.OleDb.OleDbType.VarWChar, 15, "Cve_Area"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Cve_Dep", System.Data.OleDb.OleDbType.VarWChar, 5, "Cve_Dep"))
+        Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Cve_Empleado", System.Data.OleDb.OleDbType.SmallInt, 0, "Cve_Empleado"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Cve_Mun", System.Data.OleDb.OleDbType.SmallInt, 0, "Cve_Mun"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Estado", System.Data.OleDb.OleDbType.VarWChar, 1, "Estado"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Fecha_Alta", System.Data.OleDb.OleDbType.DBDate, 0, "Fecha_Alta"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Fecha_Mov", System.Data.OleDb.OleDbType.DBDate, 0, "Fecha_Mov"))
+        Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Fecha_Resguardo", System.Data.OleDb.OleDbType.DBDate, 0, "Fecha_Resguardo"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Historial", System.Data.OleDb.OleDbType.VarWChar, 0, "Historial"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Id_Articulo", System.Data.OleDb.OleDbType.SmallInt, 0, "Id_Articulo"))
         Me.OleDbInsertCommand9.Parameters.Add(New System.Data.OleDb.OleDbParameter("Id_Cedula", System.Data.OleDb.OleDbType.VarWChar, 15, "Id_Cedula"))

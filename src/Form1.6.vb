@@ -192,15 +192,26 @@ Partial Public Class Form1
         Next
         Datos = New CedulaAltas.CedulaAltasWse()
         If Not ConfigureProxy(Datos) Then Exit Sub
-        ' The service receives the rows marked as deleted.
-        ds = Datos.EliminarCedulaAlta("s", DstMobiliario1)
-        ' Undoes the local deletion. The rows are kept and returned to status "S" rather than
-        ' removed from the local database.
-        DstMobiliario1.RejectChanges()
-        For i = 0 To DstMobiliario1.Tables(0).Rows.Count - 1
-            DstMobiliario1.Tables(0).Rows(i).Item("Status") = "S"
-        Next
-        OledbDACedulas.Update(DstMobiliario1.Tbl_CedulaAlta)
+        Try
+            ' The service receives the rows marked as deleted.
+            ds = Datos.EliminarCedulaAlta("s", DstMobiliario1)
+            ' Undoes the local deletion. The rows are kept and returned to status "S" rather than
+            ' removed from the local database.
+            DstMobiliario1.RejectChanges()
+            For i = 0 To DstMobiliario1.Tables(0).Rows.Count - 1
+                DstMobiliario1.Tables(0).Rows(i).Item("Status") = "S"
+            Next
+            OledbDACedulas.Update(DstMobiliario1.Tbl_CedulaAlta)
+        Catch ex As OleDbException
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
         CargarCedulas()
         CargarLvCedulas("X")
     End Sub
@@ -575,13 +586,20 @@ Partial Public Class Form1
 
         ' -1 lets each call wait with no time limit.
         Datos.Timeout = -1
-        For i = 0 To DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows.Count - 1
-            DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(i).Item("Status") = "S"
-
-            ' One service call per cédula. An exception from any call leaves this method before
-            ' the local Update, so no local status is saved.
-            Datos.EliminarCedula(DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(i).Item("Id_Cedula"))
-        Next i
+        Try
+            For i = 0 To DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows.Count - 1
+                ' One service call per cédula. A cédula goes back to "S" only once the service has
+                ' deleted it; after a failed call, the ones already deleted are still saved below.
+                Datos.EliminarCedula(DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(i).Item("Id_Cedula"))
+                DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(i).Item("Status") = "S"
+            Next i
+        Catch ex As SoapException
+            MensajeError("Error:" & ex.Actor, ex.Message, "Actor:" & ex.Actor & ".-->" & ex.ToString)
+            login.token = Nothing
+        Catch ex As Exception
+            MensajeError("Error:" & ex.Source, ex.Message, ex.ToString)
+            login.token = Nothing
+        End Try
         OledbCedulaBaja.Update(DstCedulaBajaEnvio1.Tbl_CedulaBaja)
         CargarCedulas()
         CargarLvCedulas("X")
@@ -604,7 +622,7 @@ Partial Public Class Form1
 
     Private Sub AddRow(ByVal myTable As DataTable)
         Dim myNewRow As DataRow
-        Dim myColumns(myTable.Rows.Count) As Object
+        Dim myColumns(myTable.Columns.Count - 1) As Object
 
         With myTable.Rows
             myColumns(0) = "hello"
@@ -618,7 +636,7 @@ Partial Public Class Form1
     Private Sub ProcesarBajas(ByVal Id_cedula As String)
         Dim DsBajasEnviadas As New DataSet
         Dim j As Integer
-        Dim dt As Data.DataTable
+        Dim dt As Data.DataTable = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
         Dim i As Integer
         Dim columnNameHistorial As String
         Dim k As Integer

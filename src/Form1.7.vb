@@ -251,6 +251,7 @@ Partial Public Class Form1
                     ' locally; other statuses are saved but need no further step.
                     If Dscambios.Tables(0).Rows(i).Item("Status") = "P" Then
 
+                        CrearDatasetEnvioTransferencias(Dscambios.Tables(0).Rows(i).Item("Id_Cedula"))
                         ProcesarTransferencias(Dscambios.Tables(0).Rows(i).Item("Id_Cedula"))
 
                     End If
@@ -287,12 +288,24 @@ Partial Public Class Form1
         If Not ConfigureProxy(Ws_EnvioTransf) Then Exit Sub
         ' A Timeout of -1 means the calls never time out.
         Ws_EnvioTransf.Timeout = -1
-        For j = 0 To DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows.Count - 1
-            ' Status is set to "S" before each remote delete. If a call throws, the loop stops and
-            ' the local Update is not reached.
-            DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows(j).Item("Status") = "S"
-            Ws_EnvioTransf.EliminarCedula(DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows(j).Item("Id_Cedula"))
-        Next
+        Try
+            For j = 0 To DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows.Count - 1
+                ' Status is set to "S" after each remote delete. If a call throws, the loop stops and
+                ' the local Update saves the ones already deleted.
+                Ws_EnvioTransf.EliminarCedula(DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows(j).Item("Id_Cedula"))
+                DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows(j).Item("Status") = "S"
+            Next
+        Catch myWebExep As System.Web.Services.Protocols.SoapException
+
+            MensajeError("Error:" & myWebExep.Actor, myWebExep.Message, "Actor:" & myWebExep.Actor & ".-->" & myWebExep.ToString)
+            login.token = Nothing
+
+        Catch exep As Exception
+
+            MensajeError("Error:" & exep.Source, exep.Message, exep.ToString)
+            login.token = Nothing
+
+        End Try
 
         OledbEnvioTransferencia.Update(DstEnvioTransferencias1.Tbl_CedulaTransferencia)
 
@@ -315,7 +328,7 @@ Partial Public Class Form1
         OleDbTbl_MobEquipo.Fill(Dst)
         OleDbTbl_MobEquipo.Update(Dst)
         Dim Dtr As DataRow
-        Dim DtrTemp2 As DataTable
+        Dim DtrTemp2 As DataTable = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
         Dim Dtcol As DataRowCollection
         Dim Stro As String
         Dim z As Integer
@@ -475,6 +488,7 @@ Partial Public Class Form1
         FmError.lblMessage.Text = Mid(Mensaje, 1, FinLinea)
         FmError.Text = Titulo
         FmError.ShowDialog()
+        FmError.Dispose()
     End Function
 
 End Class

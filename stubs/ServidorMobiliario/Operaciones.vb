@@ -14,7 +14,7 @@ Module Operaciones
     Private Const ColEntregada As String = "Entregada"
 
     ' Columnas que leen los INSERT del programa (OleDbInsertCommand9, 10 y 11) en las tablas Tmp_.
-    Private ReadOnly ColumnasTmpMobEquipo() As String = {"Cve_Area", "Cve_Dep", "Cve_Mun", "Estado", "Fecha_Alta", "Fecha_Mov", "Historial", "Id_Articulo", "Id_Cedula", "Id_Clasificacion", "Id_Inventario", "Id_Movimiento", "Marca", "Modelo", "NoFactura", "Observaciones", "PerteneceA", "Precio", "Serie", "TipMov", "Tipo_Material", "TipoAlta", "TipoMob", "YearEjercicio"}
+    Private ReadOnly ColumnasTmpMobEquipo() As String = {"Cve_Area", "Cve_Dep", "Cve_Empleado", "Cve_Mun", "Estado", "Fecha_Alta", "Fecha_Mov", "Fecha_Resguardo", "Historial", "Id_Articulo", "Id_Cedula", "Id_Clasificacion", "Id_Inventario", "Id_Movimiento", "Marca", "Modelo", "NoFactura", "Observaciones", "PerteneceA", "Precio", "Serie", "TipMov", "Tipo_Material", "TipoAlta", "TipoMob", "YearEjercicio"}
     Private ReadOnly ColumnasTmpSoftware() As String = {"Almacenamiento", "Cantidad", "CodigoFuente", "Completo", "Id_Inventario", "LicenciasReal", "LicenciasUso", "ManualTecnico", "ManualUsuario", "NombreProducto", "Objetivo", "Original", "Plataforma", "Prestado", "TipoUsuario", "Version"}
     Private ReadOnly ColumnasTmpHardware() As String = {"Completo", "DiscoDuro", "Id_Inventario", "Memoria", "Nodo", "Procesador", "Velocidad"}
 

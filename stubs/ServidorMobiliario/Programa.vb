@@ -36,12 +36,16 @@ Module Programa
         Try
             ' Se lee antes de cada llamada y se guarda después, así un reinicio y /admin lo ven.
             CargarAlmacen()
+            ' Se guarda antes de contestar, así quien recibe la respuesta ya encuentra el archivo escrito.
             If Ruta = "/admin" Then
-                Responder(Ctx, 200, "text/plain; charset=utf-8", Administrar(Ctx.Request.QueryString))
+                Dim Aviso() As Byte = Administrar(Ctx.Request.QueryString)
+                GuardarAlmacen()
+                Responder(Ctx, 200, "text/plain; charset=utf-8", Aviso)
             Else
-                Responder(Ctx, 200, "text/xml; charset=utf-8", AtenderSoap(Ruta, Ctx.Request.InputStream))
+                Dim Sobre() As Byte = AtenderSoap(Ruta, Ctx.Request.InputStream)
+                GuardarAlmacen()
+                Responder(Ctx, 200, "text/xml; charset=utf-8", Sobre)
             End If
-            GuardarAlmacen()
         Catch ex As Exception
             Console.WriteLine("Error: " & ex.Message)
             If Ruta = "/admin" Then

@@ -52,6 +52,23 @@ Public Class PruebasServicios
     End Sub
 
     <Fact>
+    Public Sub UnaCedulaDeBajaNuevaSeGuardaConElAdaptadorDeBajas()
+        Dim Base As String = CrearBase(DatosBase)
+        EnUI(Sub()
+                 Using Ventana As Form1 = AbrirVentana(Base)
+                     Ventana.CrearDatasetEnvioBajas("BAJ-1")
+                     With Ventana.DstCedulaBajaEnvio1.Tbl_CedulaBaja
+                         Dim Valores() As Object = .Rows(0).ItemArray
+                         Valores(.Columns.IndexOf("Id_Cedula")) = "BAJ-5"
+                         .Rows.Add(Valores)
+                     End With
+                     Ventana.OledbCedulaBaja.Update(Ventana.DstCedulaBajaEnvio1.Tbl_CedulaBaja)
+                 End Using
+             End Sub)
+        Assert.Equal("baja uno", Fila(Base, "SELECT Observaciones FROM Tbl_CedulaBaja WHERE Id_Cedula = 'BAJ-5'")("Observaciones"))
+    End Sub
+
+    <Fact>
     Public Sub EnviarTransferenciasLasDejaEnviadas()
         Dim Base As String = CrearBase(DatosBase)
         Using Central As New Servidor
@@ -115,14 +132,15 @@ Public Class PruebasServicios
 
     <Fact>
     Public Sub UnaTransferenciaProcesadaDaDeBajaSusArticulos()
-        Dim Base As String = CrearBase(DatosBase)
+        Dim Base As String = CrearBase(DatosBase.Concat({"UPDATE Tbl_CedulaTransferencia SET Status = 'S' WHERE Id_Cedula = 'TRA-2'"}).ToArray())
         Using Central As New Servidor
             EnUI(Sub()
                      Using Ventana As Form1 = AbrirVentana(Base), Vistos As New Dialogos(AddressOf Identificarse)
                          Ventana.RbCedulaTransferencia.PerformClick()
-                         Operar(Ventana, Ventana.mnuPorEnviar, Ventana.Button1, "TRA-1")
+                         Operar(Ventana, Ventana.mnuPorEnviar, Ventana.Button1, "TRA-1", "TRA-2")
                          Central.Decidir("TRA-1", "P", "recibida")
-                         Operar(Ventana, Ventana.mnuEnviadas, Ventana.Button2, "TRA-1")
+                         Central.Decidir("TRA-2", "P", "recibida")
+                         Operar(Ventana, Ventana.mnuEnviadas, Ventana.Button2, "TRA-1", "TRA-2")
                      End Using
                  End Sub)
         End Using
@@ -132,6 +150,9 @@ Public Class PruebasServicios
         Assert.Equal(3, CInt(Articulo("Id_Movimiento")))
         Assert.Equal("B", Articulo("TipMov"))
         Assert.Equal("Baja por Transferencia web", Articulo("Historial"))
+        ' Cada artículo toma la fecha de su propia cédula.
+        Assert.Equal(#4/1/2026#, Fila(Base, "SELECT Fecha_Mov FROM Tbl_MobEquipo WHERE Id_Inventario = 'INV-T1'")("Fecha_Mov"))
+        Assert.Equal(#4/2/2026#, Fila(Base, "SELECT Fecha_Mov FROM Tbl_MobEquipo WHERE Id_Inventario = 'INV-T2'")("Fecha_Mov"))
     End Sub
 
     ''' <summary>
@@ -171,6 +192,30 @@ Public Class PruebasServicios
     <Fact>
     Public Sub EliminarUnaTransferenciaRechazadaLaDejaPorEnviar()
         EliminarRechazada("RbCedulaTransferencia", "TRA-1", "Tbl_CedulaTransferencia")
+    End Sub
+
+    <Fact>
+    Public Sub EliminarConElServicioEnFallaLoAvisaYLaDejaRechazada()
+        Dim Base As String = CrearBase(DatosBase)
+        Using Central As New Servidor
+            System.IO.File.WriteAllText(Central.Almacen, "no es XML")
+            EnUI(Sub()
+                     Using Ventana As Form1 = AbrirVentana(Base)
+                         ' Cada falla borra el usuario: el mismo diálogo de usuario se contesta otra vez.
+                         For Each Tipo As String In {"RbCedulaAltas", "RbCedulaBajas", "RbCedulaTransferencia"}
+                             Using Vistos As New Dialogos(AddressOf Identificarse)
+                                 CType(Ventana.GrpOpciones.Controls(Tipo), RadioButton).PerformClick()
+                                 Operar(Ventana, Ventana.mnuRechazadas, Ventana.Button1, "ALT-5", "BAJ-4", "TRA-3")
+                                 Assert.Equal(Cursors.Default, Ventana.Cursor)
+                                 Assert.Single(Vistos.De(Of FrmMsgBox)())
+                             End Using
+                         Next
+                     End Using
+                 End Sub)
+        End Using
+        Assert.Equal("X", Fila(Base, "SELECT Status FROM Tbl_CedulaAlta WHERE Id_Cedula = 'ALT-5'")("Status"))
+        Assert.Equal("X", Fila(Base, "SELECT Status FROM Tbl_CedulaBaja WHERE Id_Cedula = 'BAJ-4'")("Status"))
+        Assert.Equal("X", Fila(Base, "SELECT Status FROM Tbl_CedulaTransferencia WHERE Id_Cedula = 'TRA-3'")("Status"))
     End Sub
 
     <Fact>
@@ -235,6 +280,16 @@ Public Class PruebasServicios
                              Operar(Ventana, Ventana.mnuPorEnviar, Ventana.Button1, "TRA-D2")
                          End Using
                          Central.Decidir("TRA-D2", "P", "autorizada")
+                         ' La oficina central tiene el resguardo del artículo.
+                         Dim Guardado As New DataSet
+                         Guardado.ReadXml(Central.Almacen, XmlReadMode.ReadSchema)
+                         With Guardado.Tables("Tbl_MobEquipo")
+                             .Columns.Add("Cve_Empleado", GetType(Short))
+                             .Columns.Add("Fecha_Resguardo", GetType(Date))
+                             .Rows(0)("Cve_Empleado") = 12
+                             .Rows(0)("Fecha_Resguardo") = #6/1/2026#
+                         End With
+                         Guardado.WriteXml(Central.Almacen, XmlWriteMode.WriteSchema)
                          Using Ventana As Form1 = AbrirVentana(Receptora)
                              Ventana.Button4.PerformClick()
                          End Using
@@ -242,9 +297,11 @@ Public Class PruebasServicios
                      End Using
                  End Sub)
         End Using
-        Dim Articulo As DataRow = Fila(Receptora, "SELECT Id_Cedula, Marca FROM Tmp_MobEquipo WHERE Id_Inventario = 'INV-X1'")
+        Dim Articulo As DataRow = Fila(Receptora, "SELECT Id_Cedula, Marca, Cve_Empleado, Fecha_Resguardo FROM Tmp_MobEquipo WHERE Id_Inventario = 'INV-X1'")
         Assert.Equal("TRA-D2", Articulo("Id_Cedula"))
         Assert.Equal("Apple", Articulo("Marca"))
+        Assert.Equal(12, CInt(Articulo("Cve_Empleado")))
+        Assert.Equal(#6/1/2026#, Articulo("Fecha_Resguardo"))
         Assert.Equal("Diseño", Fila(Receptora, "SELECT NombreProducto FROM Tmp_Software")("NombreProducto"))
         Assert.Equal("32 GB", Fila(Receptora, "SELECT Memoria FROM Tmp_Hardware")("Memoria"))
     End Sub
