@@ -357,7 +357,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OleDbDataAdapter5_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OledbDACedulas.RowUpdated
+    Private Sub OledbDACedulas_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OledbDACedulas.RowUpdated
 
     End Sub
     ''' <summary>
@@ -401,12 +401,12 @@ Partial Public Class Form1
         Exit Sub
 
     End Sub
-    Public Function CrearDatasetEnvioBajas(ByVal sqlwhere1 As String)
+    Public Function CrearDatasetEnvioBajas(ByVal Id_Cedula As String)
         OledbCedulaBaja.SelectCommand.CommandText = "SELECT * FROM Tbl_CedulaBaja " & _
-            "WHERE id_cedula='" & Replace(sqlwhere1, "'", "''") & "'"
+            "WHERE id_cedula='" & Replace(Id_Cedula, "'", "''") & "'"
         ' Loads a single cédula. Tables(0) must be Tbl_CedulaBaja and Tables(1) Tbl_RelacionBaja,
         ' matching the fills below.
-        OldbDetallegridBaja.SelectCommand.CommandText = "select * from Tbl_RelacionBaja Where id_cedula='" & Replace(sqlwhere1, "'", "''") & "'"
+        OldbDetallegridBaja.SelectCommand.CommandText = "select * from Tbl_RelacionBaja Where id_cedula='" & Replace(Id_Cedula, "'", "''") & "'"
 
         DstCedulaBajaEnvio1.Tbl_RelacionBaja.Clear()
         DstCedulaBajaEnvio1.Tbl_CedulaBaja.Clear()
@@ -616,7 +616,7 @@ Partial Public Class Form1
         Return al
     End Function
 
-    Private Sub OledbTbl_MobEquipoDetalleHistorial_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OleDbDataAdapter2.RowUpdated
+    Private Sub OleDbDataAdapter2_RowUpdated(ByVal sender As Object, ByVal e As System.Data.OleDb.OleDbRowUpdatedEventArgs) Handles OleDbDataAdapter2.RowUpdated
 
     End Sub
 

@@ -128,10 +128,10 @@ Partial Public Class Form1
     End Sub
 
 
-    Public Sub CrearDatasetEnvioTransferencias(ByVal sql As String)
+    Public Sub CrearDatasetEnvioTransferencias(ByVal Id_Cedula As String)
         ' Single quotes in the id are doubled so the value stays inside the SQL literal.
-        OledbEnvioTransferencia.SelectCommand.CommandText = "SELECT Autenticidad, Cve_Dep, CveDepReceptora, Fecha_Mov, Fecha_Proceso, Id_Cedula, NoCedula, Observaciones, Status, YearGenerado FROM Tbl_CedulaTransferencia WHERE id_cedula='" & Replace(sql, "'", "''") & "'"
-        OleDBEnvioRelacionTransferencia.SelectCommand.CommandText = "SELECT Id_Cedula, Id_Inventario, Observaciones FROM Tbl_RelacionTransferencia Where id_cedula='" & Replace(sql, "'", "''") & "'"
+        OledbEnvioTransferencia.SelectCommand.CommandText = "SELECT Autenticidad, Cve_Dep, CveDepReceptora, Fecha_Mov, Fecha_Proceso, Id_Cedula, NoCedula, Observaciones, Status, YearGenerado FROM Tbl_CedulaTransferencia WHERE id_cedula='" & Replace(Id_Cedula, "'", "''") & "'"
+        OleDBEnvioRelacionTransferencia.SelectCommand.CommandText = "SELECT Id_Cedula, Id_Inventario, Observaciones FROM Tbl_RelacionTransferencia Where id_cedula='" & Replace(Id_Cedula, "'", "''") & "'"
         DstEnvioTransferencias1.Tbl_RelacionTransferencia.Rows.Clear()
         DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows.Clear()
         Try
