@@ -183,7 +183,6 @@ Partial Public Class Form1
 
     Public Sub EliminarAltas()
         Dim Datos As CedulaAltas.CedulaAltasWse
-        Dim ds As System.Data.DataSet
         Dim i As Integer
         ' Rows come from Fill in the Unchanged state, so Delete only marks them. The count and
         ' indexes stay valid during the loop.
@@ -194,7 +193,7 @@ Partial Public Class Form1
         If Not ConfigureProxy(Datos) Then Exit Sub
         Try
             ' The service receives the rows marked as deleted.
-            ds = Datos.EliminarCedulaAlta("s", DstMobiliario1)
+            Datos.EliminarCedulaAlta("s", DstMobiliario1)
             ' Undoes the local deletion. The rows are kept and returned to status "S" rather than
             ' removed from the local database.
             DstMobiliario1.RejectChanges()
@@ -236,10 +235,8 @@ Partial Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim frm As New FormVisor
-        Dim Tipo As String
-        Tipo = TipoCedula.Tipo
         ' Any type other than A, B or T opens no report.
-        Select Case Tipo
+        Select Case TipoCedula.Tipo
             Case "A"
                 CrearSelectionFormula()
                 frm.ReporteName = "FormatoRecibido.rpt"
@@ -335,7 +332,7 @@ Partial Public Class Form1
         proxy.RequestSoapContext.Security.Tokens.Add(derivedKeyToken)
 
         digiSig = New MessageSignature(derivedKeyToken)
-        proxy.RequestSoapContext.Security.Elements.Add(New MessageSignature(derivedKeyToken))
+        proxy.RequestSoapContext.Security.Elements.Add(digiSig)
         ' This derived key Id is what EnviarBajas stores in the Autenticidad column of each
         ' returned row, tying the local record to this request.
         Autenticidad = derivedKeyToken.Id
@@ -424,17 +421,10 @@ Partial Public Class Form1
     End Function
     Public Sub EnviarBajas()
         Dim Datos As New CedulaBajas.CedulaBajasWse()
-        Dim ds1 As System.Data.DataSet
         Dim ds As System.Data.DataSet
         Dim Respuesta As String
         Dim i As Integer
-        Dim DtParaActualizar As New DataTable
-
-
-        Dim frm As New Form2
-
-        ds1 = DstMobiliario1
-
+        Dim DtParaActualizar As DataTable
 
         ' Writes the dataset to BajaMobi.XML in the working directory, overwriting it on each
         ' send, and reloads it.
@@ -477,7 +467,6 @@ Partial Public Class Form1
         End Try
         CargarCedulas()
         CargarLvCedulas("S")
-        frm.Dispose()
 
     End Sub
 
@@ -538,7 +527,7 @@ Partial Public Class Form1
 
     Private Sub ChecarEstadoBaja(ByVal Id_cedula As String)
         Dim sqlWhere As String
-        Dim ds2 As New DataSet
+        Dim ds2 As DataSet
         Dim ds3 As DataSet
         Dim i As Integer
         Dim Estados As New CedulaBajas.CedulaBajasWse
@@ -621,14 +610,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub AddRow(ByVal myTable As DataTable)
-        Dim myNewRow As DataRow
         Dim myColumns(myTable.Columns.Count - 1) As Object
 
         With myTable.Rows
             myColumns(0) = "hello"
             myColumns(1) = "world"
             myColumns(2) = "two"
-            myNewRow = .Add(myColumns)
+            .Add(myColumns)
         End With
 
     End Sub
@@ -640,8 +628,6 @@ Partial Public Class Form1
         Dim i As Integer
         Dim columnNameHistorial As String
         Dim k As Integer
-        Dim nuevafilaHistorial As DataRow
-        Dim filahistorial As DataRowCollection
         ' Reads the date from the first row of DstCedulaBajaEnvio1, so that dataset must already
         ' hold this cédula, as filled by CrearDatasetEnvioBajas. With no row this line throws.
         Dim Periodo As Date = DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows(0).Item("Fecha_Mov")
@@ -656,11 +642,9 @@ Partial Public Class Form1
                 Trace.Write(Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Rows(j))
             Next
 
-            dt = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
             ' Declared inside the loop, so each equipment row gets a fresh array and no values
             ' carry over from the previous row.
             Dim arraynuevafilahistorial(dt.Columns.Count - 1) As Object
-            filahistorial = dt.Rows
 
             ' Copies by column name. History columns with no match in Tbl_MobEquipo stay Nothing,
             ' and Rows.Add gives them the column default.
@@ -675,7 +659,7 @@ Partial Public Class Form1
                 Next
             Next k
 
-            nuevafilaHistorial = filahistorial.Add(arraynuevafilahistorial)
+            dt.Rows.Add(arraynuevafilahistorial)
 
             DsBajasEnviadas.Tables(0).Rows(i).Item("Historial") = "Baja web"
             ' Counts the disposal as one more movement, so for example 3 becomes 4.

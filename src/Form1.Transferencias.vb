@@ -153,10 +153,6 @@ Partial Public Class Form1
         Dim Id_Cedula As String
         Dim Ws_EnvioTransf As New Actualizacion_de_Información.CedulaTransferencias.CedulaTransferenciaWse
         Dim DtTemp As DataTable
-        Dim Fm As New Form2
-        DtTemp = New DataTable
-        Dim Dsm As DataSet
-        Dsm = Me.DstMobiliario1
         ' The dataset makes a round trip through a file, and the tables are renamed by position,
         ' so header then relation must be the order written.
         DstEnvioTransferencias1.WriteXml("TransferMobi.XML")
@@ -206,7 +202,6 @@ Partial Public Class Form1
         ' The list refresh runs whether or not sending failed.
         CargarCedulas()
         Me.CargarLvCedulas("S")
-        Fm.Dispose()
 
     End Sub
     Private Sub ChecarEstadoTransferencia(ByVal Id_cedula As String)
@@ -234,7 +229,6 @@ Partial Public Class Form1
         Next
         Try
             Dim Dscambios As DataSet
-            Dscambios = New DataSet
 
             If Not ConfigureProxy(Ws_EnvioTransf) Then Exit Sub
             Cursor = Cursors.WaitCursor
@@ -327,36 +321,32 @@ Partial Public Class Form1
         Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Clear()
         OleDbTbl_MobEquipo.Fill(Dst)
         OleDbTbl_MobEquipo.Update(Dst)
-        Dim Dtr As DataRow
-        Dim DtrTemp2 As DataTable = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
-        Dim Dtcol As DataRowCollection
-        Dim Stro As String
+        Dim DtHistorial As DataTable = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
+        Dim NombreColumna As String
         Dim z As Integer
         Dim y As Integer
-        Dim Obj As Object()
+        Dim ValoresHistorial As Object()
         For z = 0 To Dst.Tables(0).Rows.Count - 1
             For k = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Rows.Count - 1
                 Trace.Write(Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Rows(k))
             Next
-            DtrTemp2 = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial
-            ReDim Obj(CInt(DtrTemp2.Columns.Count - 1))
-            Dtcol = DtrTemp2.Rows
+            ReDim ValoresHistorial(DtHistorial.Columns.Count - 1)
 
             For k = 0 To Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Columns.Count - 1
-                Stro = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Columns(k).ColumnName
+                NombreColumna = Dst_Tbl_MobEquipoDetalleHistorial1.Tbl_MobEquipoDetalleHistorial.Columns(k).ColumnName
                 For y = 0 To Dst.Tables(0).Columns.Count - 1
-                    If Dst.Tables(0).Columns(y).ColumnName = Stro Then
+                    If Dst.Tables(0).Columns(y).ColumnName = NombreColumna Then
                         ' Values are matched by column name, not position. A history column with
-                        ' no equally named item column keeps Nothing in Obj, and Obj is
+                        ' no equally named item column keeps Nothing in ValoresHistorial, and it is
                         ' re-dimensioned for each item, so nothing carries over between items.
-                        Obj(k) = Dst.Tables(0).Rows(z).Item(y)
+                        ValoresHistorial(k) = Dst.Tables(0).Rows(z).Item(y)
                         Exit For
                     End If
                 Next
             Next
             ' The history row is added before the item is altered below, so it keeps the item's
             ' state from before the write-off.
-            Dtr = Dtcol.Add(Obj)
+            DtHistorial.Rows.Add(ValoresHistorial)
             Dst.Tables(0).Rows(z).Item("Historial") = "Baja por Transferencia web"
             ' Id_Movimiento moves one step per write-off, for example 3 becomes 4.
             Dst.Tables(0).Rows(z).Item("Id_Movimiento") += 1
@@ -366,7 +356,7 @@ Partial Public Class Form1
         Try
             ' History is saved before the items, so a failure on the items still leaves the
             ' snapshots written.
-            OleDbTbl_MobEquipoDetalleHistorial.Update(DtrTemp2)
+            OleDbTbl_MobEquipoDetalleHistorial.Update(DtHistorial)
             OleDbTbl_MobEquipo.Update(Dst)
 
             MessageBox.Show("Operación compleatada", "Envio de Transferencias", MessageBoxButtons.OK, MessageBoxIcon.Information)
