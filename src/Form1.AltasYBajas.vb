@@ -573,8 +573,7 @@ Partial Public Class Form1
         Dim i As Integer
         If Not ConfigureProxy(Datos) Then Exit Sub
 
-        ' -1 lets each call wait with no time limit.
-        Datos.Timeout = -1
+        Datos.Timeout = System.Threading.Timeout.Infinite
         Try
             For i = 0 To DstCedulaBajaEnvio1.Tbl_CedulaBaja.Rows.Count - 1
                 ' One service call per cédula. A cédula goes back to "S" only once the service has

@@ -280,8 +280,7 @@ Partial Public Class Form1
         Dim j As Integer
 
         If Not ConfigureProxy(Ws_EnvioTransf) Then Exit Sub
-        ' A Timeout of -1 means the calls never time out.
-        Ws_EnvioTransf.Timeout = -1
+        Ws_EnvioTransf.Timeout = System.Threading.Timeout.Infinite
         Try
             For j = 0 To DstEnvioTransferencias1.Tbl_CedulaTransferencia.Rows.Count - 1
                 ' Status is set to "S" after each remote delete. If a call throws, the loop stops and
