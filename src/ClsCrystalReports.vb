@@ -3,10 +3,7 @@ Option Explicit On
 
 Public Class ClsCrystalReports
 	
-	''' <summary>
-	''' Stored as Object, so Get converts it back to String. An unset value returns Nothing.
-	''' </summary>
-	Private lSelectionFormula As Object
+	Private lSelectionFormula As String
 
 	Public Property SelectionFormula() As String
 		Get
