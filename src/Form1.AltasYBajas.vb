@@ -333,8 +333,8 @@ Partial Public Class Form1
 
         digiSig = New MessageSignature(derivedKeyToken)
         proxy.RequestSoapContext.Security.Elements.Add(digiSig)
-        ' This derived key Id is what EnviarBajas stores in the Autenticidad column of each
-        ' returned row, tying the local record to this request.
+        ' This derived key Id is what EnviarAltas, EnviarBajas and Enviartransferencias store in
+        ' the Autenticidad column of each returned row, tying the local record to this request.
         Autenticidad = derivedKeyToken.Id
         proxy.RequestSoapContext.Security.Elements.Add(New EncryptedData(login.token))
         ' An empty ProxyHost means a direct connection.
